@@ -307,7 +307,11 @@ Public Class Form1
                     ReDim fanreplyarray(2)
                     temphexstorage = ""
 
-                    fanreply = serialPort.ReadExisting
+                    ' Under Mono, ReadExisting waits for input when none has arrived, so it is read
+                    ' only when bytes are waiting; a missing reply stays empty.
+                    If serialPort.BytesToRead > 0 Then
+                        fanreply = serialPort.ReadExisting
+                    End If
                     fanreply = fanreply.Trim
                     ' A reply is accepted only if it starts with "PWM" and ends with ">"; anything
                     ' else, including no reply, counts as an error.
