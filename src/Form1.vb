@@ -442,8 +442,10 @@ Public Class Form1
     End Sub
 
     Private Sub xtitlebar_clicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Closing is always cancelled here. The application ends only through Application.Exit
-        ' after the user answers Yes.
+        ' Closing is cancelled here unless the program is already exiting (under Mono,
+        ' Application.Exit raises Closing too). The application ends only through
+        ' Application.Exit after the user answers Yes.
+        If exiting Then Return
         e.Cancel = True
         If System.Windows.Forms.MessageBox.Show("Are you sure you want to close the application?", "Close Application", System.Windows.Forms.MessageBoxButtons.YesNo) = System.Windows.Forms.DialogResult.Yes Then
             exiting = True
