@@ -341,9 +341,10 @@ Public Class Form1
                     System.Windows.Forms.Application.Exit()
                 End Try
             End If
-        Else
+        ElseIf disconnectedstatus = False Then
 
-            ' A closed port at write time ends the program instead of offering a reconnect.
+            ' A closed port at write time ends the program instead of offering a reconnect. Once
+            ' disconnected, as when a fan box that kept the focus raises Leave, nothing is sent.
             MsgBox("An unexpected error has occurred:" + vbNewLine + "The Serial Port is closed and the program must exit." + vbNewLine + "Please check that the USB cable is properly connected.")
             System.Windows.Forms.Application.Exit()
         End If

@@ -135,7 +135,10 @@ Public Class Form1Tests
         For Each reply As String In {"ERROR" + vbCrLf + ">", Nothing}
             Using device As New TestDevice, boxes As New MessageBoxes, form As Form1 = ConnectForm1()
                 device.Answer = Function(command) reply
+                ' Typed into the box, which then loses the focus
+                form.NumericUpDown1.Focus()
                 form.NumericUpDown1.Value = 30
+                form.cbbCOMPorts.Focus()
                 Assert.StartsWith("A communication error occurred.", Assert.Single(boxes.Shown))
                 Assert.False(PortIsOpen(form))
                 Assert.False(form.NumericUpDown1.Enabled Or form.btnDisconnect.Enabled)
