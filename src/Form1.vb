@@ -278,7 +278,7 @@ Public Class Form1
     End Sub
 
     Private Sub writetoserialport()
-        Dim serialportarraylocation As Integer
+        Dim pwmvalue As Integer
         Dim fanreply As String
         Dim fanreplyarray() As String
         Dim temphexstorage As String
@@ -289,17 +289,17 @@ Public Class Form1
                     ' Maps 0–100 % onto the controller's PWM value. The Double is rounded when
                     ' stored in the Integer. For example, 1 % gives 300, 50 % gives 1060.6 + 278.8
                     ' = 1339, and 100 % gives 2400.
-                    serialportarraylocation = (numericupdownarray(CInt((numericupdownnum))) * 21.21212121212121) + 278.7878787878788
+                    pwmvalue = (numericupdownarray(CInt((numericupdownnum))) * 21.21212121212121) + 278.7878787878788
                     ' Only 0 % falls below 300 (it gives about 279), so "off" is sent as exactly 0
                     ' rather than the offset.
-                    If serialportarraylocation < 300 Then
-                        serialportarraylocation = 0 'account for dropoff of fan reply due to low speed setting
+                    If pwmvalue < 300 Then
+                        pwmvalue = 0 'account for dropoff of fan reply due to low speed setting
                     End If
 
                     ' Drops stale input so the reply read below belongs to this PWM command.
                     serialPort.DiscardInBuffer()
 
-                    serialPort.Write("PWM " + numericupdownnum + " " + serialportarraylocation.ToString + vbCrLf)
+                    serialPort.Write("PWM " + numericupdownnum + " " + pwmvalue.ToString + vbCrLf)
                     ' ReadExisting returns only what has arrived, so the reply must come back
                     ' within this pause.
                     Thread.Sleep(50)
