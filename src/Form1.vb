@@ -280,8 +280,6 @@ Public Class Form1
     Private Sub writetoserialport()
         Dim pwmvalue As Integer
         Dim fanreply As String
-        Dim fanreplyarray() As String
-        Dim temphexstorage As String
 
         If serialPort.IsOpen Then
             If disconnectedstatus = False And communicationerror = False Then
@@ -289,7 +287,7 @@ Public Class Form1
                     ' Maps 0–100 % onto the controller's PWM value. The Double is rounded when
                     ' stored in the Integer. For example, 1 % gives 300, 50 % gives 1060.6 + 278.8
                     ' = 1339, and 100 % gives 2400.
-                    pwmvalue = (numericupdownarray(CInt((numericupdownnum))) * 21.21212121212121) + 278.7878787878788
+                    pwmvalue = (numericupdownarray(CInt(numericupdownnum)) * 21.21212121212121) + 278.7878787878788
                     ' Only 0 % falls below 300 (it gives about 279), so "off" is sent as exactly 0
                     ' rather than the offset.
                     If pwmvalue < 300 Then
@@ -304,8 +302,6 @@ Public Class Form1
                     ' within this pause.
                     Thread.Sleep(50)
                     fanreply = ""
-                    ReDim fanreplyarray(2)
-                    temphexstorage = ""
 
                     ' Under Mono, ReadExisting waits for input when none has arrived, so it is read
                     ' only when bytes are waiting; a missing reply stays empty.
